@@ -1,0 +1,161 @@
+Public Class FrmMappaCaratteri
+
+
+    Private Sub FrmMappaCaratteri_Click(sender As Object, e As EventArgs) Handles MyBase.Click
+        LblCarattereSelezionato.Visible = False
+        lblOmbra.Visible = False
+        lblInfo.Text = ""
+
+    End Sub
+
+
+    Friend Sub AggiornaMappa(NomeFont As String)
+        Me.Text = "Mappa Caratteri - " & NomeFont
+        Dim D As Integer = 33
+        Dim Altezza As SizeF
+        Dim RidMaxMaxSimbolo As Int16
+        ' Tries sizes from 60 down and keeps the largest whose "A" is under 70 pixels high, so the
+        ' glyph fits the 70x70 enlarged label.
+        For i = 60 To 5 Step -1
+            Dim FontMisur As New Font(NomeFont, i, FontStyle.Regular)
+            Altezza = TextRenderer.MeasureText("A", FontMisur)
+            If Altezza.Height < (70) Then
+                RidMaxMaxSimbolo = i
+                Exit For
+            End If
+        Next i
+        LblCarattereSelezionato.Font = New Font(NomeFont, RidMaxMaxSimbolo, FontStyle.Regular)
+        ' Removing first keeps repeated calls from stacking handlers, which would append a
+        ' character more than once per double-click.
+        RemoveHandler LblCarattereSelezionato.DoubleClick, AddressOf LblCarattereDoubleClick
+        AddHandler LblCarattereSelezionato.DoubleClick, AddressOf LblCarattereDoubleClick
+
+        ' Same search against 35 pixels, the size of a grid cell.
+        For i = 40 To 5 Step -1
+            Dim FontMisur As New Font(NomeFont, i, FontStyle.Regular)
+            Altezza = TextRenderer.MeasureText("A", FontMisur)
+            If Altezza.Height < (35) Then
+                RidMaxMaxSimbolo = i
+                Exit For
+            End If
+        Next i
+
+        ' Later calls reuse the existing grid and only change fonts.
+        If Controls.ContainsKey("lblCarattere33") Then
+            For Each ctl As Control In Me.Controls
+                If TypeOf ctl Is Label Then
+                    ctl.Font = New Font(NomeFont, RidMaxMaxSimbolo, FontStyle.Regular)
+                End If
+            Next
+        Else
+            For i = 0 To 14
+                For j = 0 To 14
+                    Dim lblcarattere As New Label()
+                    ' A step of 34 with 35-pixel cells makes neighbouring borders overlap into one
+                    ' line; column 2 sits at 2*34+25 = 93.
+                    lblcarattere.Location = New Point(j * 34 + 25, i * 34 + 25)
+                    lblcarattere.Size = New Size(35, 35)
+
+                    lblcarattere.AutoSize = False
+                    lblcarattere.BorderStyle = BorderStyle.FixedSingle
+                    lblcarattere.BackColor = Color.White
+                    lblcarattere.TextAlign = ContentAlignment.MiddleCenter
+                    With lblcarattere
+                        Me.Controls.Add(lblcarattere)
+                        .Visible = True
+                        ' Tag holds the character code used by navigation, double-click and the
+                        ' ALT text.
+                        .Tag = D
+                        .Text = Chr(D)
+                        .Font = New Font(NomeFont, RidMaxMaxSimbolo, FontStyle.Regular)
+                        .Name = "lblCarattere" & D.ToString
+                        AddHandler lblcarattere.Click, AddressOf LblCarattereClick
+                        AddHandler lblcarattere.DoubleClick, AddressOf LblCarattereDoubleClick
+                    End With
+
+                    D += 1
+                    ' Codes 33 to 255 fill 223 of 225 cells; 255 lands in the last row, so leaving
+                    ' only the inner loop ends the build.
+                    If D = 256 Then Exit For
+                Next j
+            Next i
+        End If
+        RtbClipbord.Font = New Font(NomeFont, RidMaxMaxSimbolo, FontStyle.Regular)
+        Me.Show()
+    End Sub
+
+    Public Sub LblCarattereClick(sender As Object, e As EventArgs)
+        LblCarattereSelezionato.Tag = sender.tag
+        MostraCarattere(sender)
+    End Sub
+    Public Sub LblCarattereDoubleClick(sender As Object, e As EventArgs)
+        RtbClipbord.Text = RtbClipbord.Text & Chr(sender.tag)
+        CmdCopia.Enabled = True
+    End Sub
+
+    Private Sub CmdCopia_Click(sender As Object, e As EventArgs) Handles CmdCopia.Click
+        With RtbClipbord
+            .SelectAll()
+            .Copy()
+        End With
+    End Sub
+
+    Private Sub RtbClipbord_TextChanged(sender As Object, e As EventArgs) Handles RtbClipbord.TextChanged
+        CmdCopia.Enabled = RtbClipbord.TextLength > 0
+    End Sub
+
+    Private Sub RtbClipbord_KeyDown(sender As Object, e As KeyEventArgs) Handles RtbClipbord.KeyDown
+        Dim NumCarascelto As Long
+        If LblCarattereSelezionato.Visible Then
+            Select Case e.KeyCode
+                Case Keys.Left
+                    NumCarascelto = LblCarattereSelezionato.Tag - 1
+                Case Keys.Right
+                    NumCarascelto = LblCarattereSelezionato.Tag + 1
+                Case Keys.Down
+                    ' The grid is 15 wide and filled row by row, so plus or minus 15 moves one
+                    ' row.
+                    NumCarascelto = LblCarattereSelezionato.Tag + 15
+                Case Keys.Up
+                    NumCarascelto = LblCarattereSelezionato.Tag - 15
+            End Select
+            Dim CaraDaNevid
+            ' Other keys leave the value at 0, which fails this range check, so the selection
+            ' stays put.
+            If NumCarascelto > 32 And NumCarascelto < 256 Then
+                For Each ctl As Control In Me.Controls
+                    If ctl.Tag = NumCarascelto AndAlso (ctl.Name <> LblCarattereSelezionato.Name) Then
+                        CaraDaNevid = ctl
+                        Exit For
+                    End If
+                Next
+                If Not CaraDaNevid Is Nothing Then
+                    MostraCarattere(CaraDaNevid)
+                End If
+
+            End If
+        End If
+    End Sub
+    Private Sub MostraCarattere(sender As Object)
+
+        With LblCarattereSelezionato
+            .text = sender.Text
+            .Location = New Point((sender.Location.X - 15), (sender.Location.Y - 15))
+            .Visible = True
+            .Tag = sender.tag
+        End With
+        With lblOmbra
+            .Location = New Point(LblCarattereSelezionato.Location.X + 3, LblCarattereSelezionato.Location.Y + 3)
+            .Visible = True
+        End With
+        ' Code 65 shows as "ALT + 0065".
+        lblInfo.Text = "Tasto Assegnato:  ALT + " & Format(sender.tag, "0000")
+    End Sub
+
+    Private Sub FrmMappaCaratteri_Paint(sender As Object, e As PaintEventArgs) Handles MyBase.Paint
+        Dim g As Graphics
+        g = Me.CreateGraphics()
+        g.DrawLine(New System.Drawing.Pen(Color.Blue, 2), 10, 570, 550, 570)
+        g.Dispose()
+    End Sub
+End Class
