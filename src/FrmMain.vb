@@ -380,6 +380,9 @@ Public Class FrmMain
                 ' even when Value is switched to the sample text, so other handlers read the name
                 ' from the style.
                 .Rows.Item(inC).Cells(0).Style.Font = New Font(stNomeFont, 16, FontStyle.Regular)
+                ' Mono's grid does not grow rows for DisplayedCells and draws no text that is not
+                ' at least 5 px lower than its row, so the row is sized to the face here.
+                .Rows.Item(inC).Height = TextRenderer.MeasureText(stNomeFont, .Rows.Item(inC).Cells(0).Style.Font).Height + 5
                 lblInfo.Text = "Caricamento nomi font in corso...(" & inC & "/" & PrBarAvanzamento.Maximum & ")"
                 SStrInfo.Refresh()
                 inC += 1L
