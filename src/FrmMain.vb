@@ -407,7 +407,8 @@ Public Class FrmMain
 
         Dim inP As Boolean = True
         For Each EsempioImpostato As Label In colLblEsempi
-            If EsempioImpostato.Font.Name = sender.rows(e.RowIndex).cells(0).value.ToString Then
+            ' Only a shown slot counts: a hidden label keeps the face it last had.
+            If EsempioImpostato.Parent.Visible AndAlso EsempioImpostato.Font.Name = sender.rows(e.RowIndex).cells(0).style.font.name Then
                 inP = False
                 MsgBox("Font già aggiunto", MsgBoxStyle.Exclamation, NOME_APP)
                 Exit For
@@ -424,7 +425,7 @@ Public Class FrmMain
                             If Ctrl.Tag = "NomeFont" Then
                                 Ctrl.Text = sender.rows(e.RowIndex).cells(0).style.font.name
                             Else
-                                Ctrl.Font = New Font(sender.rows(e.RowIndex).cells(0).value.ToString, 12, FontStyle.Regular)
+                                Ctrl.Font = New Font(sender.rows(e.RowIndex).cells(0).style.font.name.ToString, 12, FontStyle.Regular)
                             End If
                         End If
                     Next Ctrl
@@ -510,9 +511,9 @@ Public Class FrmMain
         Dim ArrPreferiti() As String = My.Settings.Preferiti.Split(";")
         Dim strSelezione As String
         If GrdFamiglia.Visible Then
-            strSelezione = GrdFamiglia.SelectedCells(0).Value.ToString
+            strSelezione = GrdFamiglia.SelectedCells(0).Style.Font.Name
         Else
-            strSelezione = GrdFont.SelectedCells(0).Value.ToString
+            strSelezione = GrdFont.SelectedCells(0).Style.Font.Name
         End If
         ' The first favourite is stored without a leading separator.
         If ArrPreferiti(0).Length = 0 Then
@@ -534,7 +535,7 @@ Public Class FrmMain
 
     Private Sub grdFamiglia_KeyDown(sender As Object, e As KeyEventArgs) Handles GrdFamiglia.KeyDown
 
-        Dim strSelezione As String = GrdFamiglia.SelectedCells(0).Value.ToString
+        Dim strSelezione As String = GrdFamiglia.SelectedCells(0).Style.Font.Name
         If e.KeyCode = Keys.Delete Then
             ' Delete removes from the group being shown when Famiglia is checked, otherwise from
             ' the favourites.
@@ -589,7 +590,7 @@ Public Class FrmMain
     End Sub
 
     Private Sub GrdFont_RowEnter(sender As Object, e As DataGridViewCellEventArgs) Handles GrdFont.RowEnter
-        FontSelezionato = GrdFont.Rows(e.RowIndex).Cells.Item(0).Value
+        FontSelezionato = GrdFont.Rows(e.RowIndex).Cells.Item(0).Style.Font?.Name
         cmdPreferiti.Enabled = True
     End Sub
 
