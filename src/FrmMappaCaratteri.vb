@@ -14,12 +14,12 @@ Public Class FrmMappaCaratteri
         Dim D As Integer = 33
         Dim Altezza As SizeF
         Dim RidMaxMaxSimbolo As Int16
-        ' Tries sizes from 60 down and keeps the largest whose "A" is under 70 pixels high, so the
-        ' glyph fits the 70x70 enlarged label.
+        ' Tries sizes from 60 down and keeps the largest whose "A" fits the 70x70 enlarged label,
+        ' 68 pixels high inside its border: Mono draws no text taller than that.
         For i = 60 To 5 Step -1
             Dim FontMisur As New Font(NomeFont, i, FontStyle.Regular)
             Altezza = TextRenderer.MeasureText("A", FontMisur)
-            If Altezza.Height < (70) Then
+            If Altezza.Height <= 68 Then
                 RidMaxMaxSimbolo = i
                 Exit For
             End If
@@ -30,11 +30,11 @@ Public Class FrmMappaCaratteri
         RemoveHandler LblCarattereSelezionato.DoubleClick, AddressOf LblCarattereDoubleClick
         AddHandler LblCarattereSelezionato.DoubleClick, AddressOf LblCarattereDoubleClick
 
-        ' Same search against 35 pixels, the size of a grid cell.
+        ' Same search against a grid cell, 35 pixels and 33 inside its border.
         For i = 40 To 5 Step -1
             Dim FontMisur As New Font(NomeFont, i, FontStyle.Regular)
             Altezza = TextRenderer.MeasureText("A", FontMisur)
-            If Altezza.Height < (35) Then
+            If Altezza.Height <= 33 Then
                 RidMaxMaxSimbolo = i
                 Exit For
             End If
@@ -43,7 +43,8 @@ Public Class FrmMappaCaratteri
         ' Later calls reuse the existing grid and only change fonts.
         If Controls.ContainsKey("lblCarattere33") Then
             For Each ctl As Control In Me.Controls
-                If TypeOf ctl Is Label Then
+                ' Only the grid's labels: the enlarged character and the info line keep their size.
+                If TypeOf ctl Is Label AndAlso ctl.Name Like "lblCarattere#*" Then
                     ctl.Font = New Font(NomeFont, RidMaxMaxSimbolo, FontStyle.Regular)
                 End If
             Next
