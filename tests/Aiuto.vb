@@ -23,22 +23,26 @@ Friend Module Aiuto
         Genera(ctl, "OnKeyDown", New KeyEventArgs(tasto))
     End Sub
 
-    ''' <summary>The displayed rows of a grid in which no text is drawn.</summary>
-    Function RigheSenzaTesto(griglia As DataGridView) As List(Of Integer)
-        Dim vuote As New List(Of Integer)
-        griglia.ClearSelection()
-        Using bmp As New Bitmap(griglia.Width, griglia.Height)
-            griglia.DrawToBitmap(bmp, New Rectangle(Point.Empty, griglia.Size))
-            For inR As Integer = 0 To griglia.RowCount - 1
-                Dim rett As Rectangle = griglia.GetRowDisplayRectangle(inR, True)
-                ' A row out of sight, or cut by an edge, is not looked at.
-                If rett.Height = 0 OrElse rett.Top < 0 OrElse rett.Bottom > bmp.Height Then Continue For
-                Dim inchiostro = From y In Enumerable.Range(rett.Top + 1, rett.Height - 2)
-                                 From x In Enumerable.Range(2, Math.Min(rett.Width, griglia.Columns(0).Width) - 4)
-                                 Where bmp.GetPixel(x, y).G < 200
-                If Not inchiostro.Any Then vuote.Add(inR)
-            Next
+    ''' <summary>Whether anything dark (text) is drawn in a part of a control.</summary>
+    Function HaTesto(ctl As Control, parte As Rectangle) As Boolean
+        Using bmp As New Bitmap(ctl.Width, ctl.Height)
+            ctl.DrawToBitmap(bmp, New Rectangle(Point.Empty, ctl.Size))
+            Return (From y In Enumerable.Range(parte.Top, parte.Height)
+                    From x In Enumerable.Range(parte.Left, parte.Width)
+                    Where bmp.GetPixel(x, y).G < 200).Any
         End Using
+    End Function
+
+    ''' <summary>The rows in full sight of a grid in which no text is drawn.</summary>
+    Function RigheSenzaTesto(griglia As DataGridView) As List(Of Integer)
+        griglia.ClearSelection()
+        Dim vuote As New List(Of Integer)
+        For inR As Integer = 0 To griglia.RowCount - 1
+            Dim rett As Rectangle = griglia.GetRowDisplayRectangle(inR, True)
+            If rett.Height = 0 OrElse rett.Top < 0 OrElse rett.Bottom > griglia.Height Then Continue For
+            ' Inside the row's grid lines.
+            If Not HaTesto(griglia, New Rectangle(2, rett.Top + 1, Math.Min(rett.Width, griglia.Columns(0).Width) - 4, rett.Height - 2)) Then vuote.Add(inR)
+        Next
         Return vuote
     End Function
 
@@ -47,7 +51,7 @@ End Module
 ''' <summary>
 ''' Answers the modal windows (MsgBox, InputBox, ColorDialog) that a handler opens, from a WinForms
 ''' timer that ticks inside their loop, and keeps their titles. Each answer is a DialogResult, a
-''' String typed into the window and confirmed, or an Action run before confirming; a window
+''' String typed into the window and confirmed, or a Sub run before confirming; a window
 ''' beyond the answers gets OK.
 ''' </summary>
 Friend Class Risposte
@@ -69,8 +73,8 @@ Friend Class Risposte
             If TypeOf risposta Is String Then
                 finestra.Controls.OfType(Of TextBox).First.Text = risposta
                 risposta = DialogResult.OK
-            ElseIf TypeOf risposta Is Action Then
-                DirectCast(risposta, Action)()
+            ElseIf TypeOf risposta Is [Delegate] Then
+                DirectCast(risposta, [Delegate]).DynamicInvoke()
                 risposta = DialogResult.OK
             End If
             finestra.DialogResult = risposta
