@@ -403,7 +403,8 @@ Public Class FrmMain
 
     End Sub
 
-    Private Sub GrdFont_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles GrdFont.CellContentDoubleClick
+    ' Mono raises no CellContentDoubleClick for a text cell, so the double-click on the cell is taken.
+    Private Sub GrdFont_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles GrdFont.CellDoubleClick
 
         Dim inP As Boolean = True
         For Each EsempioImpostato As Label In colLblEsempi

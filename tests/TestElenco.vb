@@ -93,7 +93,7 @@ Public Class TestElenco
     Public Sub DoppioClic_RiempieLaPrimaRigaEsempioLibera()
         Using frm = ApriFrmMain()
             Dim nome As String = frm.GrdFont.Rows(2).Cells(0).Value.ToString
-            Genera(frm.GrdFont, "OnCellContentDoubleClick", New DataGridViewCellEventArgs(0, 2))
+            Genera(frm.GrdFont, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 2))
             Assert.True(frm.pnlEsempio1.Visible)
             Assert.False(frm.pnlEsempio2.Visible)
             Assert.Equal(nome, frm.lblNomeFonteEsempio1.Text)
@@ -102,7 +102,7 @@ Public Class TestElenco
             Assert.Equal(nome, My.Settings.FontEsempi)
 
             Using risposte As New Risposte
-                Genera(frm.GrdFont, "OnCellContentDoubleClick", New DataGridViewCellEventArgs(0, 2))
+                Genera(frm.GrdFont, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 2))
                 Assert.Equal({FrmMain.NOME_APP}, risposte.Titoli)
             End Using
             Assert.False(frm.pnlEsempio2.Visible)
@@ -120,10 +120,10 @@ Public Class TestElenco
         Using frm = ApriFrmMain()
             Dim righe = frm.GrdFont.Rows.Cast(Of DataGridViewRow).GroupBy(Function(r) r.Cells(0).Value).Select(Function(g) g.First.Index).Take(7).ToList
             For Each inR In righe.Take(6)
-                Genera(frm.GrdFont, "OnCellContentDoubleClick", New DataGridViewCellEventArgs(0, inR))
+                Genera(frm.GrdFont, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, inR))
             Next
             Using risposte As New Risposte
-                Genera(frm.GrdFont, "OnCellContentDoubleClick", New DataGridViewCellEventArgs(0, righe(6)))
+                Genera(frm.GrdFont, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, righe(6)))
                 Assert.Equal({FrmMain.NOME_APP}, risposte.Titoli)
             End Using
             Assert.Equal(String.Join(";", righe.Take(6).Select(Function(inR) frm.GrdFont.Rows(inR).Cells(0).Value)), My.Settings.FontEsempi)

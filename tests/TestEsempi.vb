@@ -6,7 +6,7 @@ Public Class TestEsempi
     Private Function EsempiDelleRighe(ParamArray righe() As Integer) As FrmMain
         Dim frm As FrmMain = ApriFrmMain()
         For Each inR In righe
-            Genera(frm.GrdFont, "OnCellContentDoubleClick", New DataGridViewCellEventArgs(0, inR))
+            Genera(frm.GrdFont, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, inR))
         Next
         Return frm
     End Function

@@ -68,8 +68,8 @@ Public Class TestImpostazioni
     Public Sub Chiusura_NoRestaSiSalvaEsempiColoriETesto()
         Dim nome As String
         Using frm = ApriFrmMain()
-            Genera(frm.GrdFont, "OnCellContentDoubleClick", New DataGridViewCellEventArgs(0, 2))
-            Genera(frm.GrdFont, "OnCellContentDoubleClick", New DataGridViewCellEventArgs(0, 3))
+            Genera(frm.GrdFont, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 2))
+            Genera(frm.GrdFont, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 3))
             nome = frm.lblNomeFonteEsempio2.Text
             frm.cmdChiudiEsempio1.PerformClick()
             frm.TxtEsempio.Text = "Prova"
