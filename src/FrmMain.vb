@@ -41,6 +41,8 @@ Public Class FrmMain
         colLblEsempi = {lblEsempio1, lblEsempio2, lblEsempio3, lblEsempio4, lblEsempio5, lblEsempio6}
         ColLucchetto = {PictBloccaEsempio1, PictBloccaEsempio2, PictBloccaEsempio3, PictBloccaEsempio4, PictBloccaEsempio5, PictBloccaEsempio6}
         ElencoFontFamiglie = New clsFamiglieFont(My.Settings.Famiglie)
+        ' Mono gives every TextBox a menu of its own, which would hide MnuTestoEsempio.
+        TxtEsempio.ContextMenu = Nothing
     End Sub
 
     Private Sub FrmMain_Shown(sender As Object, e As EventArgs) Handles Me.Shown

@@ -37,6 +37,8 @@ Public Class TestEsempi
     Public Sub MenuTestoEsempio_CambiaMaiuscoleEMinuscole(voce As String, atteso As String)
         Using frm = EsempiDelleRighe(2)
             frm.TxtEsempio.Text = "ècco Una Prova 1"
+            ' No menu of the text box's own stands before MnuTestoEsempio on a right click.
+            Assert.Null(frm.TxtEsempio.ContextMenu)
             Genera(frm.MnuTestoEsempio, "OnItemClicked", New ToolStripItemClickedEventArgs(frm.MnuTestoEsempio.Items(voce)))
             Assert.Equal(atteso, frm.TxtEsempio.Text)
             Assert.Equal(atteso, frm.lblEsempio1.Text)
