@@ -13,8 +13,6 @@ Namespace My.Resources
 
         Private resourceMan As Global.System.Resources.ResourceManager
 
-        Private resourceCulture As Global.System.Globalization.CultureInfo
-
         <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>
         Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
             Get
@@ -25,25 +23,15 @@ Namespace My.Resources
             End Get
         End Property
 
-        <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>
-        Friend Property Culture() As Global.System.Globalization.CultureInfo
-            Get
-                Return resourceCulture
-            End Get
-            Set
-                resourceCulture = Value
-            End Set
-        End Property
-
         Friend ReadOnly Property Lucchetto_Aperto() As Global.System.Drawing.Bitmap
             Get
-                Return CType(ResourceManager.GetObject("Lucchetto_Aperto", resourceCulture), Global.System.Drawing.Bitmap)
+                Return CType(ResourceManager.GetObject("Lucchetto_Aperto"), Global.System.Drawing.Bitmap)
             End Get
         End Property
 
         Friend ReadOnly Property Lucchetto_Chiuso() As Global.System.Drawing.Bitmap
             Get
-                Return CType(ResourceManager.GetObject("Lucchetto_Chiuso", resourceCulture), Global.System.Drawing.Bitmap)
+                Return CType(ResourceManager.GetObject("Lucchetto_Chiuso"), Global.System.Drawing.Bitmap)
             End Get
         End Property
     End Module
