@@ -90,6 +90,8 @@ Public Class FrmMain
                 TxtEsempio.Text = .TestoEsempio
             End If
         End With
+        ' The handlers above run only on a change, so the restored slots get text, size and colours here.
+        ImpostaEsempi()
 
         CaricaElencoFamiglie()
 
@@ -286,7 +288,8 @@ Public Class FrmMain
     End Sub
 
     Private Sub nudDimensioneFont_ValueChanged(sender As Object, e As EventArgs) Handles nudDimensioneFont.ValueChanged
-        My.Settings.DimFont = nudDimensioneFont.Value
+        ' InitializeComponent raises this with the designer's values, before the saved size is read.
+        If Created Then My.Settings.DimFont = nudDimensioneFont.Value
         ImpostaEsempi()
     End Sub
 

@@ -106,12 +106,20 @@ Public Class TestElenco
                 Assert.Equal({FrmMain.NOME_APP}, risposte.Titoli)
             End Using
             Assert.False(frm.pnlEsempio2.Visible)
+            frm.nudDimensioneFont.Value = 18
         End Using
 
+        ' The next start, with the default text, shows the slot at the saved size and colours.
+        My.Settings.ColoreFont = Color.Red
+        My.Settings.ColoreSfondo = Color.Cyan
         Using frm As New FrmMain
             frm.Show()
             Assert.True(frm.pnlEsempio1.Visible)
             Assert.Equal(My.Settings.FontEsempi, frm.lblEsempio1.Font.Name)
+            Assert.Equal(frm.TxtEsempio.Text, frm.lblEsempio1.Text)
+            Assert.Equal(18.0F, frm.lblEsempio1.Font.Size)
+            Assert.Equal(Color.Red, frm.lblEsempio1.ForeColor)
+            Assert.Equal(Color.Cyan, frm.lblEsempio1.BackColor)
         End Using
     End Sub
 
