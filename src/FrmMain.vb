@@ -806,7 +806,8 @@ Public Class FrmMain
                     kFont.Close()
 
                     Dim kFamiglie As RegistryKey = My.Computer.Registry.CurrentUser.OpenSubKey("SOFTWARE\VB and VBA Program Settings\Elenco Font\Famiglie") 'Hkey_current_user
-                    Dim ElencoFontFamiglia() As String = kFamiglie.GetValueNames()
+                    ' Without a Famiglie key the groups are imported with no fonts.
+                    Dim ElencoFontFamiglia() As String = If(kFamiglie?.GetValueNames(), New String() {})
 
                     For Each ValoreFamiglia As String In ElencoFontFamiglia
                         ' Each value under Famiglie is one group: the value name is the group and
@@ -820,7 +821,7 @@ Public Class FrmMain
                         sColl.Add(strValore)
                     Next
                     My.Settings.ElencoFontFamiglie = sColl
-                    kFamiglie.Close()
+                    kFamiglie?.Close()
 
                     ' Settings are saved before closing. Close still runs FrmMain_Closing, which,
                     ' if confirmed, sets the sample fonts, colours and text again from the current

@@ -38,7 +38,14 @@ Public Class TestImpostazioni
                 Assert.True(frm.Visible)
             End Using
 
+            ' With the Font key alone the groups are imported with no fonts.
             Scrivi("Font", New Dictionary(Of String, Object) From {{"Famiglie", "Titoli;Corpo"}})
+            Using frm = ApriFrmMain(), risposte As New Risposte(DialogResult.Yes, DialogResult.OK, DialogResult.Yes)
+                Premi(frm, Keys.F2)
+                Assert.Equal({"Importa Impostazioni", "Importa Impostazioni", FrmMain.NOME_APP}, risposte.Titoli)
+            End Using
+            Assert.Equal({"Titoli", "Corpo"}, New clsFamiglieFont(My.Settings.Famiglie).getElencoFamiglie())
+
             Scrivi("Famiglie", New Dictionary(Of String, Object) From {{"Titoli", "Arial;Verdana"}, {"Corpo", ""}})
             Using frm = ApriFrmMain(), risposte As New Risposte(DialogResult.Yes, DialogResult.OK, DialogResult.Yes)
                 Premi(frm, Keys.F2)
