@@ -260,6 +260,7 @@ Public Class FrmMain
                 For inDm As Long = 40 To 5 Step -1
                     Dim FontProva As New Font(colLblEsempi(inD).Font.Name, inDm, FontStile)
                     Dim SizeStringa As SizeF = TextRenderer.MeasureText(TxtEsempio.Text, FontProva)
+                    FontProva.Dispose()
                     If SizeStringa.Height < colLblEsempi(inD).Height Then
                         inDimFont = inDm
                         Exit For

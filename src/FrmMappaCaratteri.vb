@@ -19,6 +19,7 @@ Public Class FrmMappaCaratteri
         For i = 60 To 5 Step -1
             Dim FontMisur As New Font(NomeFont, i, FontStyle.Regular)
             Altezza = TextRenderer.MeasureText("A", FontMisur)
+            FontMisur.Dispose()
             If Altezza.Height <= 68 Then
                 RidMaxMaxSimbolo = i
                 Exit For
@@ -34,20 +35,26 @@ Public Class FrmMappaCaratteri
         For i = 40 To 5 Step -1
             Dim FontMisur As New Font(NomeFont, i, FontStyle.Regular)
             Altezza = TextRenderer.MeasureText("A", FontMisur)
+            FontMisur.Dispose()
             If Altezza.Height <= 33 Then
                 RidMaxMaxSimbolo = i
                 Exit For
             End If
         Next i
 
-        ' Later calls reuse the existing grid and only change fonts.
+        ' The grid's labels share one font.
+        Dim FontCella As New Font(NomeFont, RidMaxMaxSimbolo, FontStyle.Regular)
+        ' Later calls reuse the existing grid and only change fonts; the old one is released once
+        ' every label has the new one.
         If Controls.ContainsKey("lblCarattere33") Then
+            Dim FontVecchio As Font = Controls("lblCarattere33").Font
             For Each ctl As Control In Me.Controls
                 ' Only the grid's labels: the enlarged character and the info line keep their size.
                 If TypeOf ctl Is Label AndAlso ctl.Name Like "lblCarattere#*" Then
-                    ctl.Font = New Font(NomeFont, RidMaxMaxSimbolo, FontStyle.Regular)
+                    ctl.Font = FontCella
                 End If
             Next
+            FontVecchio.Dispose()
         Else
             For i = 0 To 14
                 For j = 0 To 14
@@ -68,7 +75,7 @@ Public Class FrmMappaCaratteri
                         ' ALT text.
                         .Tag = D
                         .Text = Chr(D)
-                        .Font = New Font(NomeFont, RidMaxMaxSimbolo, FontStyle.Regular)
+                        .Font = FontCella
                         .Name = "lblCarattere" & D.ToString
                         AddHandler lblcarattere.Click, AddressOf LblCarattereClick
                         AddHandler lblcarattere.DoubleClick, AddressOf LblCarattereDoubleClick
@@ -154,9 +161,11 @@ Public Class FrmMappaCaratteri
     End Sub
 
     Private Sub FrmMappaCaratteri_Paint(sender As Object, e As PaintEventArgs) Handles MyBase.Paint
+        ' The line goes on the paint event's own surface, which the double buffer shows.
         Dim g As Graphics
-        g = Me.CreateGraphics()
-        g.DrawLine(New System.Drawing.Pen(Color.Blue, 2), 10, 570, 550, 570)
-        g.Dispose()
+        g = e.Graphics
+        Using PennaBlu As New System.Drawing.Pen(Color.Blue, 2)
+            g.DrawLine(PennaBlu, 10, 570, 550, 570)
+        End Using
     End Sub
 End Class
