@@ -11,9 +11,9 @@ Public Class FrmMappaCaratteri
 
     Friend Sub AggiornaMappa(NomeFont As String)
         Me.Text = "Mappa Caratteri - " & NomeFont
-        Dim D As Integer = 33
+        Dim CodiceCarattere As Integer = 33
         Dim Altezza As SizeF
-        Dim RidMaxMaxSimbolo As Int16
+        Dim DimMaxSimbolo As Int16
         ' Tries sizes from 60 down and keeps the largest whose "A" fits the 70x70 enlarged label,
         ' 68 pixels high inside its border: Mono draws no text taller than that.
         For i = 60 To 5 Step -1
@@ -21,11 +21,11 @@ Public Class FrmMappaCaratteri
             Altezza = TextRenderer.MeasureText("A", FontMisur)
             FontMisur.Dispose()
             If Altezza.Height <= 68 Then
-                RidMaxMaxSimbolo = i
+                DimMaxSimbolo = i
                 Exit For
             End If
         Next i
-        LblCarattereSelezionato.Font = New Font(NomeFont, RidMaxMaxSimbolo, FontStyle.Regular)
+        LblCarattereSelezionato.Font = New Font(NomeFont, DimMaxSimbolo, FontStyle.Regular)
         ' Removing first keeps repeated calls from stacking handlers, which would append a
         ' character more than once per double-click.
         RemoveHandler LblCarattereSelezionato.DoubleClick, AddressOf LblCarattereDoubleClick
@@ -37,13 +37,13 @@ Public Class FrmMappaCaratteri
             Altezza = TextRenderer.MeasureText("A", FontMisur)
             FontMisur.Dispose()
             If Altezza.Height <= 33 Then
-                RidMaxMaxSimbolo = i
+                DimMaxSimbolo = i
                 Exit For
             End If
         Next i
 
         ' The grid's labels share one font.
-        Dim FontCella As New Font(NomeFont, RidMaxMaxSimbolo, FontStyle.Regular)
+        Dim FontCella As New Font(NomeFont, DimMaxSimbolo, FontStyle.Regular)
         ' Later calls reuse the existing grid and only change fonts; the old one is released once
         ' every label has the new one.
         If Controls.ContainsKey("lblCarattere33") Then
@@ -73,22 +73,22 @@ Public Class FrmMappaCaratteri
                         .Visible = True
                         ' Tag holds the character code used by navigation, double-click and the
                         ' ALT text.
-                        .Tag = D
-                        .Text = Chr(D)
+                        .Tag = CodiceCarattere
+                        .Text = Chr(CodiceCarattere)
                         .Font = FontCella
-                        .Name = "lblCarattere" & D.ToString
+                        .Name = "lblCarattere" & CodiceCarattere
                         AddHandler lblcarattere.Click, AddressOf LblCarattereClick
                         AddHandler lblcarattere.DoubleClick, AddressOf LblCarattereDoubleClick
                     End With
 
-                    D += 1
+                    CodiceCarattere += 1
                     ' Codes 33 to 255 fill 223 of 225 cells; 255 lands in the last row, so leaving
                     ' only the inner loop ends the build.
-                    If D = 256 Then Exit For
+                    If CodiceCarattere = 256 Then Exit For
                 Next j
             Next i
         End If
-        RtbClipbord.Font = New Font(NomeFont, RidMaxMaxSimbolo, FontStyle.Regular)
+        RtbClipbord.Font = New Font(NomeFont, DimMaxSimbolo, FontStyle.Regular)
         Me.Show()
     End Sub
 
@@ -113,32 +113,32 @@ Public Class FrmMappaCaratteri
     End Sub
 
     Private Sub RtbClipbord_KeyDown(sender As Object, e As KeyEventArgs) Handles RtbClipbord.KeyDown
-        Dim NumCarascelto As Long
+        Dim NumCarattereScelto As Long
         If LblCarattereSelezionato.Visible Then
             Select Case e.KeyCode
                 Case Keys.Left
-                    NumCarascelto = LblCarattereSelezionato.Tag - 1
+                    NumCarattereScelto = LblCarattereSelezionato.Tag - 1
                 Case Keys.Right
-                    NumCarascelto = LblCarattereSelezionato.Tag + 1
+                    NumCarattereScelto = LblCarattereSelezionato.Tag + 1
                 Case Keys.Down
                     ' The grid is 15 wide and filled row by row, so plus or minus 15 moves one
                     ' row.
-                    NumCarascelto = LblCarattereSelezionato.Tag + 15
+                    NumCarattereScelto = LblCarattereSelezionato.Tag + 15
                 Case Keys.Up
-                    NumCarascelto = LblCarattereSelezionato.Tag - 15
+                    NumCarattereScelto = LblCarattereSelezionato.Tag - 15
             End Select
-            Dim CaraDaNevid
+            Dim CarattereDaEvidenziare
             ' Other keys leave the value at 0, which fails this range check, so the selection
             ' stays put.
-            If NumCarascelto > 32 And NumCarascelto < 256 Then
+            If NumCarattereScelto > 32 And NumCarattereScelto < 256 Then
                 For Each ctl As Control In Me.Controls
-                    If ctl.Tag = NumCarascelto AndAlso (ctl.Name <> LblCarattereSelezionato.Name) Then
-                        CaraDaNevid = ctl
+                    If ctl.Tag = NumCarattereScelto AndAlso (ctl.Name <> LblCarattereSelezionato.Name) Then
+                        CarattereDaEvidenziare = ctl
                         Exit For
                     End If
                 Next
-                If Not CaraDaNevid Is Nothing Then
-                    MostraCarattere(CaraDaNevid)
+                If Not CarattereDaEvidenziare Is Nothing Then
+                    MostraCarattere(CarattereDaEvidenziare)
                 End If
 
             End If
@@ -162,10 +162,8 @@ Public Class FrmMappaCaratteri
 
     Private Sub FrmMappaCaratteri_Paint(sender As Object, e As PaintEventArgs) Handles MyBase.Paint
         ' The line goes on the paint event's own surface, which the double buffer shows.
-        Dim g As Graphics
-        g = e.Graphics
         Using PennaBlu As New System.Drawing.Pen(Color.Blue, 2)
-            g.DrawLine(PennaBlu, 10, 570, 550, 570)
+            e.Graphics.DrawLine(PennaBlu, 10, 570, 550, 570)
         End Using
     End Sub
 End Class
