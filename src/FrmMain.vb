@@ -98,7 +98,7 @@ Public Class FrmMain
         For Each car As FontFamily In ElencoFont.Families
             ' Each name gets a leading ";" that Substring(1) drops once. Arial and Verdana give
             ' ";Arial;Verdana", then "Arial;Verdana".
-            strTesto &= ";" & car.Name.ToString
+            strTesto &= ";" & car.Name
         Next car
         CaricaGrigliaFont(GrdFont, Split(strTesto.Substring(1), ";"))
         Enabled = True
@@ -410,7 +410,7 @@ Public Class FrmMain
     End Sub
 
     ' Mono raises no CellContentDoubleClick for a text cell, so the double-click on the cell is taken.
-    Private Sub GrdFont_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles GrdFont.CellDoubleClick
+    Private Sub GrdFont_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles GrdFont.CellDoubleClick
 
         Dim inP As Boolean = True
         For Each EsempioImpostato As Label In colLblEsempi
@@ -483,19 +483,17 @@ Public Class FrmMain
             Case "mnuTuttoMaiuscolo"
                 TxtEsempio.Text = TxtEsempio.Text.ToUpper
             Case "MnuInvertiMaiuscoleMinuscole"
-                Dim strBuiler As New StringBuilder
-                Dim TestoModificato As String
+                Dim strBuilder As New StringBuilder
                 For Each car As Char In TxtEsempio.Text
                     If Char.IsLower(car) Then
-                        strBuiler.Append(Char.ToUpper(car))
+                        strBuilder.Append(Char.ToUpper(car))
                     ElseIf Char.IsUpper(car) Then
-                        strBuiler.Append(Char.ToLower(car))
+                        strBuilder.Append(Char.ToLower(car))
                     Else
-                        strBuiler.Append(car)
+                        strBuilder.Append(car)
                     End If
                 Next
-                TestoModificato = strBuiler.ToString
-                TxtEsempio.Text = TestoModificato
+                TxtEsempio.Text = strBuilder.ToString
             Case "MnuTuttoMinuscolo"
                 TxtEsempio.Text = TxtEsempio.Text.ToLower
             Case "MnuTutteInizialiMaiuscole"
@@ -556,7 +554,7 @@ Public Class FrmMain
                     Dim lstPreferiti As List(Of String) = My.Settings.Preferiti.Split(";").ToList
                     lstPreferiti.Remove(strSelezione)
                     My.Settings.Preferiti = String.Join(";", lstPreferiti)
-                    CaricaGrigliaFont(GrdFamiglia, My.Settings.Preferiti.Split(";").ToArray)
+                    CaricaGrigliaFont(GrdFamiglia, My.Settings.Preferiti.Split(";"))
                 End If
             End If
         End If
